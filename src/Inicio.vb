@@ -1,0 +1,5 @@
+Module Inicio
+    Sub Main()
+        Application.Run(Login)
+    End Sub
+End Module
