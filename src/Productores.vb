@@ -31,6 +31,8 @@ Public Class Productores
         TextBoxDni.MaxLength = 8
         TextBoxRuc.MaxLength = 11
         TextBoxCodigo.MaxLength = 10
+        ' Grid column widths scale with the form: 1 at 96 dpi.
+        resolucion = New SizeF(CurrentAutoScaleDimensions.Width / AutoScaleDimensions.Width, CurrentAutoScaleDimensions.Height / AutoScaleDimensions.Height)
         ' All three search fields start in prefix mode. PictureBox4 and PictureBox5 are hidden and
         ' only hold the two mode images.
         PictureBox1.Image = PictureBox4.Image

@@ -116,4 +116,16 @@ Module Ayuda
         Next
         Return valores
     End Function
+
+    ''' <summary>Logs in to Prospección and searches the producers by one field, as a person would.</summary>
+    Sub Buscar(ByVal campo As String, ByVal texto As String)
+        If Not F.Productores.Visible Then
+            F.Login.Show()
+            F.Login.MenuItem1.PerformClick()
+        End If
+        Dim caja As TextBox = CType(F.Productores.Controls("TextBox" & campo), TextBox)
+        caja.Focus()
+        caja.Text = texto
+        F.Productores.Button3.PerformClick()
+    End Sub
 End Module
