@@ -176,7 +176,7 @@ Public Class Predios
         EditarPredio.Show()
         Me.Hide()
     End Sub
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click, MenuItem4.Click
 
         Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
         Dim Cnxn As SqlCeConnection = New SqlCeConnection
@@ -237,8 +237,8 @@ Public Class Predios
             Ds1.Tables.Clear()
             Ds.Fill(Ds1)
             EditarPredio.TextBoxUdepartamento.Text = (Ds1.Tables(0).Rows(0).Item(0)).ToString
-            EditarPredio.TextBoxUdistrito.Text = (Ds1.Tables(0).Rows(0).Item(1)).ToString
-            EditarPredio.TextBoxUprovincia.Text = (Ds1.Tables(0).Rows(0).Item(2)).ToString
+            EditarPredio.TextBoxUprovincia.Text = (Ds1.Tables(0).Rows(0).Item(1)).ToString
+            EditarPredio.TextBoxUdistrito.Text = (Ds1.Tables(0).Rows(0).Item(2)).ToString
 
             Cmd.CommandText = "SELECT TDEPARTAMENTOS.NOMB_DPTO_DPT, TPROVINCIAS.NOMB_PROV_TPR, TDISTRITOS.NOMB_DIST_TDI FROM TDEPARTAMENTOS, TPROVINCIAS,  TDISTRITOS, PREDIOS_PADRON  WHERE TDEPARTAMENTOS.CODI_DEPA_DPT = TPROVINCIAS.CODI_DEPA_DPT AND TPROVINCIAS.CODI_PROV_TPR = TDISTRITOS.CODI_PROV_TPR AND TDEPARTAMENTOS.CODI_DEPA_DPT = TDISTRITOS.CODI_DEPA_DPT AND  PREDIOS_PADRON.CODI_DEPA_PRO = TDISTRITOS.CODI_DEPA_DPT And PREDIOS_PADRON.CODI_PROV_PRO = TDISTRITOS.CODI_PROV_TPR And PREDIOS_PADRON.CODI_DIST_PRO = TDISTRITOS.CODI_DIST_TDI And  PREDIOS_PADRON.CODI_PRED_PRE=@pred"
             Cmd.Parameters.Clear()
@@ -252,7 +252,7 @@ Public Class Predios
         Me.Hide()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click, MenuItem5.Click
         Try
             Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
             Dim Cnxn As SqlCeConnection = New SqlCeConnection
