@@ -94,6 +94,7 @@ Partial Public Class BaseProspeccion
         Me.DataGrid1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.DataGrid1.Location = New System.Drawing.Point(7, 63)
         Me.DataGrid1.Name = "DataGrid1"
+        Me.DataGrid1.ReadOnly = True
         Me.DataGrid1.RowHeadersVisible = False
         Me.DataGrid1.Size = New System.Drawing.Size(226, 175)
         Me.DataGrid1.TabIndex = 16

@@ -11,7 +11,7 @@ Public Class BuscaPersonal
     Private Sub TextBoxNom_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub TextBoxNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNom.TextChanged
+    Private Sub TextBoxNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNom.TextChanged, Button1.Click
         Try
 
             connection.ConnectionString = Login.coneccion

@@ -182,6 +182,7 @@ Partial Class EditarPredio
         '
         'ComboBoxCondicion
         '
+        Me.ComboBoxCondicion.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxCondicion.Items.Add("PROPIETARIO                             P")
         Me.ComboBoxCondicion.Items.Add("ARRENDATARIO                            A")
         Me.ComboBoxCondicion.Items.Add("POSESIONARIO                            S")
@@ -413,6 +414,7 @@ Partial Class EditarPredio
         '
         'ComboBoxCCPP
         '
+        Me.ComboBoxCCPP.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxCCPP.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCCPP.Location = New System.Drawing.Point(50, 56)
         Me.ComboBoxCCPP.Name = "ComboBoxCCPP"

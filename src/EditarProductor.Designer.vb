@@ -446,6 +446,7 @@ Partial Class EditarProductor
         '
         'ComboBoxDepartamento
         '
+        Me.ComboBoxDepartamento.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDepartamento.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDepartamento.Location = New System.Drawing.Point(78, 66)
         Me.ComboBoxDepartamento.Name = "ComboBoxDepartamento"
@@ -462,6 +463,7 @@ Partial Class EditarProductor
         '
         'ComboBoxProvincia
         '
+        Me.ComboBoxProvincia.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxProvincia.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxProvincia.Location = New System.Drawing.Point(78, 88)
         Me.ComboBoxProvincia.Name = "ComboBoxProvincia"
@@ -478,6 +480,7 @@ Partial Class EditarProductor
         '
         'ComboBoxDistrito
         '
+        Me.ComboBoxDistrito.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDistrito.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDistrito.Location = New System.Drawing.Point(78, 110)
         Me.ComboBoxDistrito.Name = "ComboBoxDistrito"

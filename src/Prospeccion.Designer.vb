@@ -253,6 +253,7 @@ Partial Class Prospeccion
         '
         'ComboBoxFenologia
         '
+        Me.ComboBoxFenologia.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxFenologia.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxFenologia.Location = New System.Drawing.Point(64, 110)
         Me.ComboBoxFenologia.Name = "ComboBoxFenologia"
@@ -269,6 +270,7 @@ Partial Class Prospeccion
         '
         'ComboBoxOrganoEvaluado
         '
+        Me.ComboBoxOrganoEvaluado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxOrganoEvaluado.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxOrganoEvaluado.Location = New System.Drawing.Point(64, 132)
         Me.ComboBoxOrganoEvaluado.Name = "ComboBoxOrganoEvaluado"
@@ -344,6 +346,7 @@ Partial Class Prospeccion
         '
         'ComboBoxNOM
         '
+        Me.ComboBoxNOM.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxNOM.Items.Add("AUSENTE")
         Me.ComboBoxNOM.Items.Add("BAJO")
         Me.ComboBoxNOM.Items.Add("MEDIO")
@@ -364,6 +367,7 @@ Partial Class Prospeccion
         '
         'ComboBoxNOA
         '
+        Me.ComboBoxNOA.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxNOA.Items.Add("AUSENTE")
         Me.ComboBoxNOA.Items.Add("BAJO")
         Me.ComboBoxNOA.Items.Add("MEDIO")
@@ -400,6 +404,7 @@ Partial Class Prospeccion
         '
         'ComboBoxNidColonia
         '
+        Me.ComboBoxNidColonia.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxNidColonia.Items.Add("SI")
         Me.ComboBoxNidColonia.Items.Add("NO")
         Me.ComboBoxNidColonia.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
@@ -434,6 +439,7 @@ Partial Class Prospeccion
         '
         'ComboBoxTperatura
         '
+        Me.ComboBoxTperatura.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxTperatura.Items.Add("BAJA")
         Me.ComboBoxTperatura.Items.Add("MEDIA")
         Me.ComboBoxTperatura.Items.Add("ALTA")
@@ -453,6 +459,7 @@ Partial Class Prospeccion
         '
         'ComboBoxHumedad
         '
+        Me.ComboBoxHumedad.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxHumedad.Items.Add("BAJA")
         Me.ComboBoxHumedad.Items.Add("MEDIA")
         Me.ComboBoxHumedad.Items.Add("ALTA")
@@ -498,6 +505,7 @@ Partial Class Prospeccion
         '
         'ComboBoxDistrib
         '
+        Me.ComboBoxDistrib.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDistrib.Items.Add("GENERALIZADA                            01")
         Me.ComboBoxDistrib.Items.Add("LOCALIZADA                              02")
         Me.ComboBoxDistrib.Items.Add("FOCALIZADA                              03")
@@ -517,6 +525,7 @@ Partial Class Prospeccion
         '
         'ComboBoxManejo
         '
+        Me.ComboBoxManejo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxManejo.Items.Add("SIN MANEJO                              01")
         Me.ComboBoxManejo.Items.Add("CONTROL QUIMICO                         02")
         Me.ComboBoxManejo.Items.Add("CONTROL CULTURAL                        03")
