@@ -136,7 +136,7 @@ Partial Class EditarPredio
         Me.CheckBoxNombre.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.CheckBoxNombre.Location = New System.Drawing.Point(60, 44)
         Me.CheckBoxNombre.Name = "CheckBoxNombre"
-        Me.CheckBoxNombre.Size = New System.Drawing.Size(120, 20)
+        Me.CheckBoxNombre.Size = New System.Drawing.Size(170, 20)
         Me.CheckBoxNombre.TabIndex = 4
         Me.CheckBoxNombre.Text = "Nombre verificado"
         '
@@ -350,7 +350,7 @@ Partial Class EditarPredio
         Me.Label10.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Label10.Location = New System.Drawing.Point(4, 2)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(60, 18)
+        Me.Label10.Size = New System.Drawing.Size(44, 18)
         Me.Label10.Text = "Dpto."
         '
         'TextBoxUdepartamento
@@ -367,7 +367,7 @@ Partial Class EditarPredio
         Me.Label11.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Label11.Location = New System.Drawing.Point(4, 20)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(60, 18)
+        Me.Label11.Size = New System.Drawing.Size(44, 18)
         Me.Label11.Text = "Prov."
         '
         'TextBoxUprovincia
@@ -384,7 +384,7 @@ Partial Class EditarPredio
         Me.Label12.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Label12.Location = New System.Drawing.Point(4, 38)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(60, 18)
+        Me.Label12.Size = New System.Drawing.Size(44, 18)
         Me.Label12.Text = "Distrito"
         '
         'TextBoxUdistrito
@@ -409,7 +409,7 @@ Partial Class EditarPredio
         Me.Label13.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.Label13.Location = New System.Drawing.Point(4, 58)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(60, 18)
+        Me.Label13.Size = New System.Drawing.Size(44, 18)
         Me.Label13.Text = "CCPP"
         '
         'ComboBoxCCPP

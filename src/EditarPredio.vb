@@ -44,9 +44,10 @@ Public Class EditarPredio
         Try
             Dim codigos As String = TextBoxcCodigos.Text
             Dim ubicacion As String = ", CODI_CCPP_PRE=@ccpp, CODI_DEPA_PRE=@depa, CODI_PROV_PRE=@prov, CODI_DIST_PRE=@dist"
-            ' An edit changes the location only when a district was picked.
+            ' An edit writes back what Predios loads into the form, and the location only when a
+            ' district was picked.
             If codigos = "" Then ubicacion = ""
-            Dim sql As String = "UPDATE PREDIOS_PADRON SET NOMB_PRED_PRE=@nombre, AREA_PRED_PRE=@area, AREA_PROSPECTAR=@prospectar, LATI_PRED_PRE=@latitud, LONG_PRED_PRE=@longitud, ALTI_PRED_PRE=@altitud, CODI_COND_PRE=@condicion, ZONA_PRED_PRE=@zona, FLAG_NOMB_PRE=@flag" & ubicacion & " WHERE CODI_PROD_PRO=@prod AND CODI_PRED_PRE=@pred"
+            Dim sql As String = "UPDATE PREDIOS_PADRON SET NOMB_PRED_PRE=@nombre, AREA_PRED_PRE=@area, AREA_PROSPECTAR=@prospectar, LATI_PRED_PRE=@latitud, LONG_PRED_PRE=@longitud, ALTI_PRED_PRE=@altitud, FLAG_NOMB_PRE=@flag" & ubicacion & " WHERE CODI_PROD_PRO=@prod AND CODI_PRED_PRE=@pred"
             If Me.Text = "Nuevo Predio." Then
                 sql = "INSERT INTO PREDIOS_PADRON (CODI_PROD_PRO, CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE, AREA_PROSPECTAR, LATI_PRED_PRE, LONG_PRED_PRE, ALTI_PRED_PRE, CODI_COND_PRE, ZONA_PRED_PRE, FLAG_NOMB_PRE, CODI_CCPP_PRE, CODI_DEPA_PRE, CODI_PROV_PRE, CODI_DIST_PRE, PDA) VALUES (@prod, @pred, @nombre, @area, @prospectar, @latitud, @longitud, @altitud, @condicion, @zona, @flag, @ccpp, @depa, @prov, @dist, 1)"
             End If

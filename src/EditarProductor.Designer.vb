@@ -162,7 +162,7 @@ Partial Class EditarProductor
         Me.RadioButtonPn.Name = "RadioButtonPn"
         Me.RadioButtonPn.Size = New System.Drawing.Size(100, 20)
         Me.RadioButtonPn.TabIndex = 3
-        Me.RadioButtonPn.Text = "Persona Natural"
+        Me.RadioButtonPn.Text = "Natural"
         '
         'RadioButtonPj
         '
@@ -171,7 +171,7 @@ Partial Class EditarProductor
         Me.RadioButtonPj.Name = "RadioButtonPj"
         Me.RadioButtonPj.Size = New System.Drawing.Size(110, 20)
         Me.RadioButtonPj.TabIndex = 4
-        Me.RadioButtonPj.Text = "Persona Jurídica"
+        Me.RadioButtonPj.Text = "Jurídica"
         '
         'RadioButtonRs
         '
@@ -442,7 +442,7 @@ Partial Class EditarProductor
         Me.LabelDep.Location = New System.Drawing.Point(4, 68)
         Me.LabelDep.Name = "LabelDep"
         Me.LabelDep.Size = New System.Drawing.Size(74, 18)
-        Me.LabelDep.Text = "Departamento"
+        Me.LabelDep.Text = "Depto."
         '
         'ComboBoxDepartamento
         '

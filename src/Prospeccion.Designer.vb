@@ -482,16 +482,16 @@ Partial Class Prospeccion
         Me.RadioButtonContinuo.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.RadioButtonContinuo.Location = New System.Drawing.Point(0, 0)
         Me.RadioButtonContinuo.Name = "RadioButtonContinuo"
-        Me.RadioButtonContinuo.Size = New System.Drawing.Size(80, 20)
+        Me.RadioButtonContinuo.Size = New System.Drawing.Size(70, 20)
         Me.RadioButtonContinuo.TabIndex = 20
         Me.RadioButtonContinuo.Text = "Continuo"
         '
         'RadioButtonDisperso
         '
         Me.RadioButtonDisperso.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.RadioButtonDisperso.Location = New System.Drawing.Point(84, 0)
+        Me.RadioButtonDisperso.Location = New System.Drawing.Point(72, 0)
         Me.RadioButtonDisperso.Name = "RadioButtonDisperso"
-        Me.RadioButtonDisperso.Size = New System.Drawing.Size(80, 20)
+        Me.RadioButtonDisperso.Size = New System.Drawing.Size(70, 20)
         Me.RadioButtonDisperso.TabIndex = 21
         Me.RadioButtonDisperso.Text = "Disperso"
         '

@@ -87,14 +87,14 @@ Public Class PrediosTests
     <Fact>
     Public Sub GuardarUnaEdicionCambiaLaUbicacionSoloSiSeEligioDistrito()
         Probar(Sub()
-                   Const fila As String = "SELECT NOMB_PRED_PRE || '|' || AREA_PRED_PRE || '|' || CODI_DIST_PRE || '|' || CODI_CCPP_PRE || '|' || PDA FROM PREDIOS_PADRON WHERE CODI_PROD_PRO = '10001' AND CODI_PRED_PRE = '01'"
+                   Const fila As String = "SELECT NOMB_PRED_PRE || '|' || AREA_PRED_PRE || '|' || CODI_DIST_PRE || '|' || CODI_CCPP_PRE || '|' || CODI_COND_PRE || '|' || PDA FROM PREDIOS_PADRON WHERE CODI_PROD_PRO = '10001' AND CODI_PRED_PRE = '01'"
                    IrAPredios("10001")
                    Pulsar("Button2")
                    Dim editar As Global.Prospeccion.EditarPredio = F.EditarPredio
                    editar.TextBoxNombrePredio.Text = "LA HUERTA BAJA"
                    editar.TextBoxArea.Text = "3"
                    editar.MenuItem1.PerformClick()
-                   Assert.Equal(New String() {"LA HUERTA BAJA|3.0|02|0003|0"}, Leer(fila))
+                   Assert.Equal(New String() {"LA HUERTA BAJA|3.0|02|0003|P|0"}, Leer(fila))
                    Assert.Equal("01|LA HUERTA BAJA|3|2.5", Filas(F.Predios.DataGrid1)(0))
                    Pulsar("Button2")
                    editar.ButtonUbicacion.PerformClick()
@@ -103,7 +103,7 @@ Public Class PrediosTests
                    F.SeleccionarDistrito.DataGrid1.CurrentCell = New DataGridCell(0, 1)
                    editar.ComboBoxCCPP.SelectedIndex = 0
                    editar.MenuItem1.PerformClick()
-                   Assert.Equal(New String() {"LA HUERTA BAJA|3.0|01|0012|0"}, Leer(fila))
+                   Assert.Equal(New String() {"LA HUERTA BAJA|3.0|01|0012|P|0"}, Leer(fila))
                End Sub)
     End Sub
 
