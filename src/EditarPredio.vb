@@ -63,9 +63,9 @@ Public Class EditarPredio
                      New SqlCeParameter("@zona", IIf(RadioButtonRural.Checked, "R", "U")), _
                      New SqlCeParameter("@flag", IIf(CheckBoxNombre.Checked, "S", "N")), _
                      New SqlCeParameter("@ccpp", Codigo(ComboBoxCCPP)), _
-                     New SqlCeParameter("@depa", Mid(codigos, 1, 2).Trim), _
-                     New SqlCeParameter("@prov", Mid(codigos, 3, 2).Trim), _
-                     New SqlCeParameter("@dist", Mid(codigos, 5, 2).Trim))
+                     New SqlCeParameter("@depa", Mid(codigos, 1, 2)), _
+                     New SqlCeParameter("@prov", Mid(codigos, 3, 2)), _
+                     New SqlCeParameter("@dist", Mid(codigos, 5, 2)))
             TextBoxcCodigos.Text = ""
             Productores.IrPredios()
             Me.Hide()
