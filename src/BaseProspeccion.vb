@@ -70,7 +70,7 @@ Public Class BaseProspeccion
             Me.Hide()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -97,8 +97,6 @@ Public Class BaseProspeccion
             Adapter.SelectCommand = cmd
             ' Fill opens and closes the connection itself, so no explicit Open is needed here.
             Adapter.Fill(dataset1)
-            Prospeccion.Show()
-            Me.Hide()
 
             Prospeccion.TabControl1.SelectedIndex = 0
 
@@ -212,12 +210,15 @@ Public Class BaseProspeccion
                 cmd.Parameters.AddWithValue("@numero", CStr(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)))
                 ' ExecuteNonQuery, unlike Fill, needs an open connection.
                 conn.Open()
-                ' Zero affected rows means no row matched the key, and it is reported with this
-                ' message.
-                If cmd.ExecuteNonQuery() = 0 Then
-                    MessageBox.Show("No se puede eliminar el Predio porque esta registrado en el servidor de ELLADEX...")
-                End If
-                conn.Close()
+                Try
+                    ' Zero affected rows means no row matched the key, and it is reported with this
+                    ' message.
+                    If cmd.ExecuteNonQuery() = 0 Then
+                        MessageBox.Show("No se puede eliminar el Predio porque esta registrado en el servidor de ELLADEX...")
+                    End If
+                Finally
+                    conn.Close()
+                End Try
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)

@@ -53,6 +53,7 @@ Public Class BuscaCultivos
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles.Item("Nombre Cient.").Width = 111
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles.Item("Perfil").Width = 1
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -65,8 +66,8 @@ Public Class BuscaCultivos
         Try
             ' Column indexes follow the SELECT order; reordering the query columns changes what
             ' lands in each field.
-            Prospeccion.TextBoxCultivo.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1) + "- " + DataGrid1.Item(DataGrid1.CurrentRowIndex, 2)
             Prospeccion.TextBoxCodCult.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
+            Prospeccion.TextBoxCultivo.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1) + "- " + DataGrid1.Item(DataGrid1.CurrentRowIndex, 2)
             Prospeccion.TextBoxCodFeno.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 3)
             Dim dtset_RE As New DataSet
 
@@ -101,7 +102,7 @@ Public Class BuscaCultivos
             Prospeccion.Show()
             Me.Hide()
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
 
     End Sub
@@ -136,6 +137,7 @@ Public Class BuscaCultivos
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles.Item("Nombre Cient.").Width = 111
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles.Item("Perfil").Width = 1
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -170,6 +172,7 @@ Public Class BuscaCultivos
             DataGrid1.DataSource = dtset.Tables(0)
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Public Sub limpiaGrid()

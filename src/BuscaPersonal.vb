@@ -42,7 +42,7 @@ Public Class BuscaPersonal
             DataGrid1.TableStyles("MAESTRO_PERSONALV").GridColumnStyles("Apellidos y Nombres").Width = 220
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -53,11 +53,15 @@ Public Class BuscaPersonal
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        ' Column 1 is the name and column 0 the code, following the SELECT order.
-        Prospeccion.TextBoxResponsable.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)
-        Prospeccion.TextBoxCodResponsable.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
-        Prospeccion.Show()
-        Me.Hide()
+        Try
+            ' Column 1 is the name and column 0 the code, following the SELECT order.
+            Prospeccion.TextBoxResponsable.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)
+            Prospeccion.TextBoxCodResponsable.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
+            Prospeccion.Show()
+            Me.Hide()
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+        End Try
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click

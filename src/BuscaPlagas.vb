@@ -70,7 +70,7 @@ Public Class BuscaPlagas
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Comun").Width = 111
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Cient.").Width = 111
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -82,12 +82,16 @@ Public Class BuscaPlagas
 
     Private Sub MenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
-        ' Columns 0, 1 and 2 follow the SELECT order: code, scientific name, common name. The name
-        ' field gets "scientific- common".
-        Prospeccion.TextBoxCodPlaga.Text = Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 0)
-        Prospeccion.TextBoxPlaga.Text = Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 1) + "- " + Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 2)
-        Prospeccion.Show()
-        Me.Hide()
+        Try
+            ' Columns 0, 1 and 2 follow the SELECT order: code, scientific name, common name. The
+            ' name field gets "scientific- common".
+            Prospeccion.TextBoxCodPlaga.Text = Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 0)
+            Prospeccion.TextBoxPlaga.Text = Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 1) + "- " + Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 2)
+            Prospeccion.Show()
+            Me.Hide()
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+        End Try
 
     End Sub
     Public Sub limpiaGrid()
@@ -125,7 +129,7 @@ Public Class BuscaPlagas
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Comun").Width = 111
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Cient.").Width = 111
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
 
     End Sub
@@ -155,7 +159,7 @@ Public Class BuscaPlagas
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Comun").Width = 111
             Me.DataGrid1.TableStyles("CATALOGO_PLAGA").GridColumnStyles("Nombre Cient.").Width = 111
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
 
 

@@ -72,7 +72,7 @@ Public Class Login
         For i = 0 To dtset.Tables(0).Rows.Count - 1
             ComboBoxSede.Items.Add(dtset.Tables(0).Rows(i).Item(0) + "-" + dtset.Tables(0).Rows(i).Item(1))
         Next
-        ComboBoxSede.SelectedIndex = 0
+        If ComboBoxSede.Items.Count > 0 Then ComboBoxSede.SelectedIndex = 0
         ComboBoxModulo.SelectedIndex = 0
         ComboBoxUsuario.SelectedIndex = 0
     End Sub

@@ -262,9 +262,10 @@ Public Class Predios
             Cnxn.ConnectionString = Login.coneccion
             Cmd.Connection = Cnxn
             'VERIFICACIÓN DE EXISTENCIA DE ANIMALES PARA EL PRESENTE PREDIO
-            Cmd.CommandText = "SELECT CODI_PRED_PRE FROM ANIMALES_PADRON WHERE CODI_PRED_PRE=@pred"
-            ' This parameter is also used by the DELETE below, which runs on the same command.
+            Cmd.CommandText = "SELECT CODI_PRED_PRE FROM ANIMALES_PADRON WHERE CODI_PRED_PRE=@pred AND CODI_PROD_PRO=@prod"
+            ' These parameters are also used by the DELETE below, which runs on the same command.
             Cmd.Parameters.AddWithValue("@pred", Convert.ToString(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)))
+            Cmd.Parameters.AddWithValue("@prod", TextBoxCodPro.Text)
             Ds.SelectCommand = Cmd
             ' The animal check runs before the confirmation. Fill opens and closes the connection
             ' itself.
@@ -274,14 +275,17 @@ Public Class Predios
             If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " & vbCrLf & "¿DESEA CONTINUAR?", "?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.OK Then
                 'si el predio no posee registros de animales se ejecuta sentencia
                 If (Ds1.Tables(0).Rows.Count <= 0) Then
-                    Cmd.CommandText = "DELETE FROM PREDIOS_PADRON WHERE CODI_PRED_PRE=@pred AND PDA=1"
+                    Cmd.CommandText = "DELETE FROM PREDIOS_PADRON WHERE CODI_PRED_PRE=@pred AND CODI_PROD_PRO=@prod AND PDA=1"
                     ' ExecuteNonQuery needs an open connection, unlike Fill.
                     Cnxn.Open()
-                    ' Zero affected rows means no plot with this code and PDA = 1 was found.
-                    If Cmd.ExecuteNonQuery = 0 Then
-                        MessageBox.Show("No se puede eliminar el Predio porque esta registrado en el servidor de ELLADEX...")
-                    End If
-                    Cnxn.Close()
+                    Try
+                        ' Zero affected rows means this producer has no plot with this code and PDA = 1.
+                        If Cmd.ExecuteNonQuery = 0 Then
+                            MessageBox.Show("No se puede eliminar el Predio porque esta registrado en el servidor de ELLADEX...")
+                        End If
+                    Finally
+                        Cnxn.Close()
+                    End Try
 
                 Else
                     MessageBox.Show("No se puede eliminar el Predio porque tiene Animales registrados...")

@@ -124,6 +124,9 @@ Public Class PrediosTests
         Probar(Sub()
                    IrAPredios("10003")
                    Pulsar("Button3")
+                   Pulsar("Button1")
+                   F.EditarPredio.TextBoxNombrePredio.Text = "LOTE DEL VALLE"
+                   F.EditarPredio.MenuItem1.PerformClick()
                    IrAPredios("10001")
                    Pulsar("Button1")
                    F.EditarPredio.TextBoxNombrePredio.Text = "LOTE NUEVO"
@@ -133,7 +136,7 @@ Public Class PrediosTests
                    Pulsar("Button3")
                    Assert.Equal(New String() {"No se puede eliminar el Predio porque tiene Animales registrados...", "No se puede eliminar el Predio porque esta registrado en el servidor de ELLADEX..."}, Mensajes.Where(Function(m) Not m.Contains("¿DESEA CONTINUAR?")))
                    Assert.Equal(New String() {"01|LA HUERTA|3.5|2.5", "02|EL ALTO|1.2|1"}, Filas(F.Predios.DataGrid1))
-                   Assert.Equal("01,02,05", String.Join(",", Leer("SELECT CODI_PRED_PRE FROM PREDIOS_PADRON ORDER BY 1")))
+                   Assert.Equal("01,02,05,91", String.Join(",", Leer("SELECT CODI_PRED_PRE FROM PREDIOS_PADRON ORDER BY 1")))
                    F.Predios.MenuItem2.PerformClick()
                    Assert.True(F.Productores.Visible)
                    Assert.False(F.Predios.Visible)

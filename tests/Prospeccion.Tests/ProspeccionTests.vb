@@ -59,6 +59,10 @@ Public Class ProspeccionTests
                    Assert.Equal(4, Filas(cultivos.DataGrid1).Count)
                    cultivos.TextBoxNom.Text = "limon"
                    Assert.Empty(Filas(cultivos.DataGrid1))
+                   cultivos.MenuItem1.PerformClick()
+                   Assert.Single(Mensajes)
+                   Assert.True(cultivos.Visible)
+                   Assert.Equal("|", F.Prospeccion.TextBoxCultivo.Text & "|" & F.Prospeccion.TextBoxCodCult.Text)
                    cultivos.Button1.PerformClick()
                    Assert.Equal(New String() {"0102|Citrus limon|LIMONERO|P01"}, Filas(cultivos.DataGrid1))
                    cultivos.ComboBox1.SelectedIndex = 1
@@ -75,6 +79,9 @@ Public Class ProspeccionTests
                    Dim plagas As Global.Prospeccion.BuscaPlagas = F.BuscaPlagas
                    plagas.TextBoxNom.Text = "frug"
                    Assert.Empty(Filas(plagas.DataGrid1))
+                   plagas.MenuItem1.PerformClick()
+                   Assert.Equal(2, Mensajes.Count)
+                   Assert.True(plagas.Visible)
                    plagas.Button1.PerformClick()
                    Assert.Equal(New String() {"P0003|Spodoptera frugiperda|GUSANO COGOLLERO"}, Filas(plagas.DataGrid1))
                    plagas.ComboBox1.SelectedIndex = 1
@@ -87,6 +94,9 @@ Public Class ProspeccionTests
                    personal.TextBoxNom.Text = "FLORES"
                    Assert.Equal(New String() {"E0101|FLORES CASTRO ANA", "E0103|SALAS FLORES CARLOS"}, Filas(personal.DataGrid1))
                    personal.DataGrid1.DataSource = Nothing
+                   personal.MenuItem1.PerformClick()
+                   Assert.Equal(3, Mensajes.Count)
+                   Assert.True(personal.Visible)
                    personal.Button1.PerformClick()
                    Assert.Equal(2, Filas(personal.DataGrid1).Count)
                    personal.DataGrid1.CurrentRowIndex = 1
@@ -147,7 +157,14 @@ Public Class ProspeccionTests
     <Fact>
     Public Sub GuardarUnaEdicionCambiaLaEvaluacion()
         Probar(Sub()
+                   Leer("UPDATE EVALUACION SET FECHA_FID = NULL WHERE NUMERO_EVALUACION = 2")
                    IrAEvaluaciones()
+                   F.BaseProspeccion.DataGrid1.CurrentRowIndex = 1
+                   Pulsar("Button2")
+                   Assert.Single(Mensajes)
+                   Assert.True(F.BaseProspeccion.Visible)
+                   Assert.False(F.Prospeccion.Visible)
+                   F.BaseProspeccion.DataGrid1.CurrentRowIndex = 0
                    Pulsar("Button2")
                    Dim p As Global.Prospeccion.Prospeccion = F.Prospeccion
                    Assert.Equal("2026-11-03|0101|Citrus sinensis- NARANJO|FLORACION                                        0102|FRUTO                                              03|BAJO|AUSENTE|LARVA|NO|0.5|MEDIA|ALTA|True|False|2|2|1|1.5|1.5|P0001|Ceratitis capitata- MOSCA DEL MEDITERRANEO|GENERALIZADA                            01|CONTROL QUIMICO                         02|E0101|FLORES CASTRO ANA|2026-11-03|-77.2070|-11.4950|188|PRIMERA VISITA", Campos())
