@@ -22,7 +22,7 @@ Public Class Predios
             EditarPredio.ComboBoxCondicion.SelectedIndex = 0
             EditarPredio.TextBoxProspectar.Text = ""
 
-            Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
+            Dim Adaptador As SqlCeDataAdapter = New SqlCeDataAdapter
             Dim Cnxn As SqlCeConnection = New SqlCeConnection
             Dim Cmd As New SqlCeCommand
             Dim Ds1 As New DataSet
@@ -34,11 +34,11 @@ Public Class Predios
             ' The producer code comes from the current row of the Productores grid, not from
             ' TextBoxCodPro.
             Cmd.Parameters.AddWithValue("@prod", Convert.ToString(Productores.DataGrid1.Item(Productores.DataGrid1.CurrentRowIndex, 0)))
-            Ds.SelectCommand = Cmd
+            Adaptador.SelectCommand = Cmd
             ' Only the first row is read, and with the descending order that is the highest code
             ' among this producer's plots with PDA = 1. For example, if that code is 95 the new
             ' plot gets "96". With no such row the default "91" is used.
-            Ds.Fill(Ds1, 0, 1, "PREDIOS_PADRON")
+            Adaptador.Fill(Ds1, 0, 1, "PREDIOS_PADRON")
             If Ds1.Tables("PREDIOS_PADRON").Rows.Count > 0 Then
                 EditarPredio.TextBoxCodPre.Text = Val(Ds1.Tables("PREDIOS_PADRON").Rows(0).Item(0) + 1).ToString
             Else
@@ -82,7 +82,7 @@ Public Class Predios
 
         BaseProspeccion.TextBoxAProspectar.Text = (Me.DataGrid1.Item(Me.DataGrid1.CurrentRowIndex, 3)).ToString
 
-        Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
+        Dim Adaptador As SqlCeDataAdapter = New SqlCeDataAdapter
         Dim Cnxn As SqlCeConnection = New SqlCeConnection
         Dim Cmd As New SqlCeCommand
         Dim Ds1 As New DataSet
@@ -92,9 +92,9 @@ Public Class Predios
         Cmd.Parameters.AddWithValue("@prod", TextBoxCodPro.Text.Trim)
         Cmd.Parameters.AddWithValue("@pred", Convert.ToString(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)))
 
-        Ds.SelectCommand = Cmd
+        Adaptador.SelectCommand = Cmd
         ' At most 20 evaluations are loaded.
-        Ds.Fill(Ds1, 0, 20, "EVALUACION")
+        Adaptador.Fill(Ds1, 0, 20, "EVALUACION")
 
         BaseProspeccion.DataGrid1.DataSource = Ds1.Tables(0)
 
@@ -178,7 +178,7 @@ Public Class Predios
     End Sub
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click, MenuItem4.Click
 
-        Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
+        Dim Adaptador As SqlCeDataAdapter = New SqlCeDataAdapter
         Dim Cnxn As SqlCeConnection = New SqlCeConnection
         Dim Cmd As New SqlCeCommand
         Dim Ds1 As New DataSet
@@ -191,8 +191,8 @@ Public Class Predios
         Cmd.CommandText = "SELECT * FROM PREDIOS_PADRON WHERE CODI_PRED_PRE=@pred AND CODI_PROD_PRO=@prod ORDER BY CODI_PRED_PRE"
         Cmd.Parameters.AddWithValue("@pred", Convert.ToString(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)))
         Cmd.Parameters.AddWithValue("@prod", TextBoxCodPro.Text)
-        Ds.SelectCommand = Cmd
-        Ds.Fill(Ds1)
+        Adaptador.SelectCommand = Cmd
+        Adaptador.Fill(Ds1)
 
         EditarPredio.Text = "Editar Predio."
         EditarPredio.TextBoxCodigo.Text = TextBoxCodPro.Text
@@ -235,7 +235,7 @@ Public Class Predios
             Cmd.Parameters.AddWithValue("@pred", EditarPredio.TextBoxCodPre.Text)
             ' Clearing the tables makes the new result land at Tables(0) again.
             Ds1.Tables.Clear()
-            Ds.Fill(Ds1)
+            Adaptador.Fill(Ds1)
             EditarPredio.TextBoxUdepartamento.Text = (Ds1.Tables(0).Rows(0).Item(0)).ToString
             EditarPredio.TextBoxUprovincia.Text = (Ds1.Tables(0).Rows(0).Item(1)).ToString
             EditarPredio.TextBoxUdistrito.Text = (Ds1.Tables(0).Rows(0).Item(2)).ToString
@@ -254,7 +254,7 @@ Public Class Predios
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click, MenuItem5.Click
         Try
-            Dim Ds As SqlCeDataAdapter = New SqlCeDataAdapter
+            Dim Adaptador As SqlCeDataAdapter = New SqlCeDataAdapter
             Dim Cnxn As SqlCeConnection = New SqlCeConnection
             Dim Cmd As New SqlCeCommand
             Dim Ds1 As New DataSet
@@ -266,10 +266,10 @@ Public Class Predios
             ' These parameters are also used by the DELETE below, which runs on the same command.
             Cmd.Parameters.AddWithValue("@pred", Convert.ToString(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)))
             Cmd.Parameters.AddWithValue("@prod", TextBoxCodPro.Text)
-            Ds.SelectCommand = Cmd
+            Adaptador.SelectCommand = Cmd
             ' The animal check runs before the confirmation. Fill opens and closes the connection
             ' itself.
-            Ds.Fill(Ds1)
+            Adaptador.Fill(Ds1)
 
 
             If MessageBox.Show("Se eliminará permanentemente el registro seleccionado...  " & vbCrLf & "¿DESEA CONTINUAR?", "?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.OK Then

@@ -361,7 +361,7 @@ Public Class Productores
     ''' <summary>
     ''' Deletes the selected producer only if it has no parcels and its row has PDA=1.
     ''' </summary>
-    Sub bPruductor()
+    Sub bProductor()
         Try
             Dim MiAdaptador As SqlCeDataAdapter = New SqlCeDataAdapter()
             Dim MiConexion As SqlCeConnection = New SqlCeConnection()
@@ -667,7 +667,7 @@ Public Class Productores
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        bPruductor()
+        bProductor()
     End Sub
 
     Private Sub Label3_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.ParentChanged
@@ -695,11 +695,11 @@ Public Class Productores
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        bPruductor()
+        bProductor()
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
-        bPruductor()
+        bProductor()
     End Sub
 
 
