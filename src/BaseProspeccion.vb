@@ -109,7 +109,6 @@ Public Class BaseProspeccion
             Prospeccion.DateTimePickerFecha.Value = dataset1.Tables(0).Rows(0).Item(4)
             Prospeccion.TextBoxCodCult.Text = dataset1.Tables(0).Rows(0).Item(5).ToString.Trim
             Prospeccion.TextBoxCultivo.Text = dataset1.Tables(0).Rows(0).Item(36).ToString.Trim
-            Dataset2 = New DataSet
             ' Adapter.SelectCommand is this same cmd object, so changing its CommandText and
             ' parameters changes what each later Adapter.Fill runs. Clearing the parameters keeps
             ' earlier ones out of the next query.

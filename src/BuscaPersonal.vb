@@ -5,7 +5,6 @@ Public Class BuscaPersonal
     Private connection As New SqlCeConnection
     Private command As New SqlCeCommand
     Private dtset As New DataSet
-    Private i As Integer
 
 
     Private Sub TextBoxNom_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)

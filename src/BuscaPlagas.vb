@@ -9,7 +9,6 @@ Public Class BuscaPlagas
     Dim command As New SqlCeCommand
     Dim dtset As New DataSet
 
-    Dim i As Integer
     Private Sub TextBoxNom_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub

@@ -31,13 +31,10 @@ Friend Class FileDownloader
             Dim reportBuffer As Integer = 10240
             Dim buffer As Byte() = New Byte(reportBuffer - 1) {}
             Dim bytesRead As Integer = 0
-            Dim total As Integer = 0
 
             ' Read returns 0 only at the end of the stream. It may return fewer than 10240 bytes,
             ' which is why only bytesRead bytes are written.
             While (InlineAssignHelper(bytesRead, responseStream.Read(buffer, 0, reportBuffer))) > 0
-                total += bytesRead
-
                 fileStream.Write(buffer, 0, bytesRead)
             End While
             success = True

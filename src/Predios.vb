@@ -26,7 +26,6 @@ Public Class Predios
             Dim Cnxn As SqlCeConnection = New SqlCeConnection
             Dim Cmd As New SqlCeCommand
             Dim Ds1 As New DataSet
-            Dim Ds2 As New DataSet
 
             Cnxn.ConnectionString = Login.coneccion
             Cmd.Connection = Cnxn
@@ -127,12 +126,10 @@ Public Class Predios
             End Try
         Next
 
-        Dim Acuenta2 As String = Acuenta
-
         ' Repeated rows get their Pros(ha) and Suman cells blanked, so a group shows its values
         ' only once. For example, if rows 0, 1 and 2 are equal, Acuenta is "1|2|" and rows 1 and 2
         ' are blanked. The empty item after the last "|" is skipped.
-        Dim coddivididos As String() = Acuenta2.Split("|")
+        Dim coddivididos As String() = Acuenta.Split("|")
         For z As Integer = 0 To coddivididos.Length - 1 'Recorrido por los códigos
             If coddivididos(z) <> "" Then
                 BaseProspeccion.DataGrid1.Item(Val(coddivididos(z)), 2) = ""
@@ -182,7 +179,6 @@ Public Class Predios
         Dim Cnxn As SqlCeConnection = New SqlCeConnection
         Dim Cmd As New SqlCeCommand
         Dim Ds1 As New DataSet
-        Dim Ds2 As New DataSet
         EditarPredio.TextBoxCodigo.Text = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
 
         Cnxn.ConnectionString = Login.coneccion

@@ -12,8 +12,6 @@ Public Class Productores
     End Sub
 
 #Region "Declaraciones"
-    Dim soloLetras As String
-    Dim soloNumeros As String
     Dim i As Integer
     Dim resolucion As SizeF
 #End Region
