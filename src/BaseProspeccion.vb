@@ -4,12 +4,6 @@
 ''' </summary>
 Public Class BaseProspeccion
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
     ''' <summary>
     ''' Salir hides this form instead of closing it, so its fields keep their values.
     ''' </summary>
@@ -224,9 +218,5 @@ Public Class BaseProspeccion
         End Try
         ' This sits outside the Try, so it runs after a delete, a cancel or an error alike.
         Predios.irProspeccion()
-    End Sub
-    Private Sub BaseProspeccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-    End Sub
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
     End Sub
 End Class

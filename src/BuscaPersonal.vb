@@ -7,9 +7,6 @@ Public Class BuscaPersonal
     Private dtset As New DataSet
 
 
-    Private Sub TextBoxNom_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
-
     Private Sub TextBoxNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNom.TextChanged, Button1.Click
         Try
 
@@ -66,8 +63,5 @@ Public Class BuscaPersonal
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Prospeccion.Show()
         Me.Hide()
-    End Sub
-
-    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
     End Sub
 End Class

@@ -76,12 +76,4 @@ Public Class Login
         ComboBoxModulo.SelectedIndex = 0
         ComboBoxUsuario.SelectedIndex = 0
     End Sub
-
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-
-    End Sub
-
-    Private Sub ComboBoxUsuario_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxUsuario.SelectedIndexChanged
-
-    End Sub
 End Class

@@ -1,14 +1,7 @@
 Imports System.Data.SqlServerCe
 
 Public Class Predios
-    Private resolucion As System.Drawing.SizeF
-    Private Sub TextBoxDni_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-    End Sub
 
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Productores.Show()
-        Me.Hide()
-    End Sub
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             ' EditarPredio keeps the values from its last use, so every field is reset here before
@@ -59,12 +52,6 @@ Public Class Predios
             EditarPredio.ComboBoxCCPP.Items.Clear()
             EditarPredio.TextBoxUdistrito.Text = ""
             EditarPredio.TextBoxUprovincia.Text = ""
-
-            Try
-
-            Catch ex As Exception
-
-            End Try
 
             EditarPredio.Show()
             Me.Hide()
@@ -218,8 +205,6 @@ Public Class Predios
             EditarPredio.CheckBoxNombre.Checked = False
         End If
 
-        If Ds1.Tables(0).Rows(0).Item(29).ToString.Trim = "P" Then
-        End If
         Try
 
             Cmd.CommandText = "SELECT TDEPARTAMENTOS.NOMB_DPTO_DPT, TPROVINCIAS.NOMB_PROV_TPR, TDISTRITOS.NOMB_DIST_TDI FROM TDEPARTAMENTOS, TPROVINCIAS,  TDISTRITOS, PREDIOS_PADRON  WHERE TDEPARTAMENTOS.CODI_DEPA_DPT = TPROVINCIAS.CODI_DEPA_DPT AND TPROVINCIAS.CODI_PROV_TPR = TDISTRITOS.CODI_PROV_TPR AND TDEPARTAMENTOS.CODI_DEPA_DPT = TDISTRITOS.CODI_DEPA_DPT AND  PREDIOS_PADRON.CODI_DEPA_PRE = TDISTRITOS.CODI_DEPA_DPT And PREDIOS_PADRON.CODI_PROV_PRE = TDISTRITOS.CODI_PROV_TPR And PREDIOS_PADRON.CODI_DIST_PRE = TDISTRITOS.CODI_DIST_TDI And  PREDIOS_PADRON.CODI_PROD_PRO=@prod AND PREDIOS_PADRON.CODI_PRED_PRE=@pred"

@@ -148,9 +148,6 @@ Public Class Productores
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
-
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         IrPredios()
     End Sub
@@ -668,10 +665,6 @@ Public Class Productores
         bProductor()
     End Sub
 
-    Private Sub Label3_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.ParentChanged
-
-    End Sub
-
     ''' <summary>
     ''' Salir hides the form instead of closing it, so Productores_Closed does not run on this path.
     ''' </summary>
@@ -688,24 +681,11 @@ Public Class Productores
         eProductor("E")
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
-
-    End Sub
-
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         bProductor()
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         bProductor()
-    End Sub
-
-
-    Private Sub TextBoxDni_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxDni.TextChanged
-
-    End Sub
-
-    Private Sub TextBoxApellido_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxApellido.TextChanged
-
     End Sub
 End Class
