@@ -11,7 +11,7 @@ Public Class BaseProspeccion
         Predios.Show()
         Me.Hide()
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             '''''parámetros iniciales''''''
             Prospeccion.Text = "Registro Prospeccion"
@@ -67,7 +67,7 @@ Public Class BaseProspeccion
             MessageBox.Show(ex.ToString)
         End Try
     End Sub
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
             Prospeccion.LabelEstadoGPS.Visible = False
             Prospeccion.Text = "Editar Prospeccion"

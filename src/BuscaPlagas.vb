@@ -15,7 +15,7 @@ Public Class BuscaPlagas
         Me.ComboBox1.SelectedIndex = 0
     End Sub
 
-    Private Sub TextBoxNom_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNom.TextChanged
+    Private Sub TextBoxNom_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxNom.TextChanged
         Try
 
             Me.connection.ConnectionString = Login.coneccion
@@ -53,13 +53,13 @@ Public Class BuscaPlagas
         End Try
     End Sub
 
-    Private Sub MenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         ' The form is hidden, not closed, so the last search is still there on the next visit.
         Prospeccion.Show()
         Me.Hide()
     End Sub
 
-    Private Sub MenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
 
         Try
             ' Columns 0, 1 and 2 follow the SELECT order: code, scientific name, common name. The
@@ -82,7 +82,7 @@ Public Class BuscaPlagas
         Me.DataGrid1.DataSource = dat
 
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
             Me.connection.ConnectionString = Login.coneccion
             Me.command.Connection = Me.connection
@@ -113,7 +113,7 @@ Public Class BuscaPlagas
 
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Try
 
             Me.connection.ConnectionString = Login.coneccion

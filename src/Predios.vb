@@ -134,7 +134,7 @@ Public Class Predios
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonModulo.Click
+    Private Sub ButtonModulo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonModulo.Click
         Try
 
             Select Case ButtonModulo.Text
