@@ -34,8 +34,6 @@ Public Class SeleccionarDistrito
         comandBD.Parameters.AddWithValue("@prov", My.Forms.EditarPredio.TextBoxcCodigos.Text.Substring(2, 2))
         comandBD.Parameters.AddWithValue("@dist", My.Forms.EditarPredio.TextBoxcCodigos.Text.Substring(4, 2))
         adaptadorBD.Fill(dsCentrosPoblados)
-        dsCentrosPoblados.Tables.Clear()
-        adaptadorBD.Fill(dsCentrosPoblados)
 
 
         Dim n As Integer
